@@ -2,8 +2,8 @@
 '   Stand-in for GrapeCity.ActiveReports, the reporting engine (a renderer), which
 '   can't be had: a plain section report of a page header and a detail section
 '   of labels and text boxes, laid out on pages by Run; a viewer that shows the
-'   pages, printing through System.Drawing.Printing, and a PDF export that
-'   writes an image of each page through PDFsharp. Units: 1/100 inch.
+'   pages, printing through System.Drawing.Printing and a PDF export through
+'   PDFsharp, both of an image of each page. Units: 1/100 inch.
 '-------------------------------------------------------------------------------
 Imports System.Drawing.Printing
 Imports GrapeCity.ActiveReports.Document
@@ -41,15 +41,18 @@ Namespace GrapeCity.ActiveReports.Document.Section
         Friend ReadOnly Items As New List(Of KeyValuePair(Of Label, String))
         Friend ReadOnly Offsets As New List(Of Single)
 
-        ''' <summary>Draws the page in 1/100 inch.</summary>
+        ''' <summary>Draws the page on a surface of 1/100 inch units.</summary>
         Public Sub Draw(ByVal g As Graphics)
             Dim i As Integer
-            Dim fmt As New StringFormat(StringFormatFlags.NoWrap)
+            Dim fmt As New StringFormat
 
             For i = 0 To Items.Count - 1
                 With Items(i).Key
                     fmt.Alignment = .Alignment
-                    g.DrawString(Items(i).Value, .Font, Brushes.Black, New RectangleF(.Left, .Top + Offsets(i), .Width, .Height), fmt)
+                    fmt.FormatFlags = If(TypeOf Items(i).Key Is TextBox, StringFormatFlags.NoWrap, 0)
+                    Using fnt As New Font(.Font.FontFamily, .Font.SizeInPoints * 100.0! / 72.0!, .Font.Style, GraphicsUnit.World)
+                        g.DrawString(Items(i).Value, fnt, Brushes.Black, New RectangleF(.Left, .Top + Offsets(i), .Width, .Height), fmt)
+                    End Using
                 End With
             Next
         End Sub
@@ -60,8 +63,7 @@ Namespace GrapeCity.ActiveReports.Document.Section
             bmp.SetResolution(intDpi, intDpi)
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(Color.White)
-                g.PageUnit = GraphicsUnit.Inch
-                g.PageScale = 0.01!
+                g.ScaleTransform(intDpi / 100.0!, intDpi / 100.0!)
                 Draw(g)
             End Using
             Return bmp
@@ -77,14 +79,15 @@ Namespace GrapeCity.ActiveReports.Document
         Public Property PageWidth As Single
         Public Property PageHeight As Single
 
-        ''' <summary>Prints every page on the default printer.</summary>
+        ''' <summary>Prints an image of every page, at 200 dpi, on the default printer.</summary>
         Public Sub Print()
             Dim intPage As Integer = 0
 
             Using pd As New PrintDocument
                 pd.DefaultPageSettings.Landscape = PageWidth > PageHeight
                 AddHandler pd.PrintPage, Sub(sender As Object, e As PrintPageEventArgs)
-                                             Pages(intPage).Draw(e.Graphics)
+                                             Dim sngScale As Single = Math.Min(e.PageBounds.Width / PageWidth, e.PageBounds.Height / PageHeight)
+                                             e.Graphics.DrawImage(Pages(intPage).ToBitmap(200, PageWidth, PageHeight), 0, 0, PageWidth * sngScale, PageHeight * sngScale)
                                              intPage += 1
                                              e.HasMorePages = intPage < Pages.Count
                                          End Sub

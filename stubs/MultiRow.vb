@@ -262,8 +262,13 @@ Namespace GrapeCity.Win.MultiRow
             End If
         End Sub
 
+        ''' <summary>A header's click comes from ColumnHeaderMouseClick, the one event that Mono raises for it.</summary>
         Private Sub mdgv_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles mdgv.CellMouseClick
-            RaiseEvent CellMouseClick(Me, New CellMouseEventArgs(e.RowIndex, CellName(e)))
+            If e.RowIndex >= 0 Then RaiseEvent CellMouseClick(Me, New CellMouseEventArgs(e.RowIndex, CellName(e)))
+        End Sub
+
+        Private Sub mdgv_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles mdgv.ColumnHeaderMouseClick
+            RaiseEvent CellMouseClick(Me, New CellMouseEventArgs(-1, CellName(e)))
         End Sub
 
         Private Sub mdgv_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles mdgv.CellMouseDoubleClick
