@@ -60,9 +60,8 @@ Public Class FrmH2507MTB_Next
         For i = 1 To 16
             If gModeData(i).blnVisible = True Then
                 ' The label shows the function key for the entry. Entries 1-7 map to F5-F11 and
-                ' entries 8-14 to Shift+F4-F10. For example, i=3 gives "F 7" and i=10 gives "F 6".
-                ' Single-digit keys get a space so names line up with F10/F11. Entries 15 and 16
-                ' keep their designer text.
+                ' entries 8-16 to Shift+F4-F12. For example, i=3 gives "F 7" and i=10 gives "F 6".
+                ' Single-digit keys get a space so names line up with F10/F11.
                 Select Case i
                     Case 1 To 5
                         btn(i).Text = "F " & Format(i + 4, "0") & "    " & gModeData(i).strName
@@ -70,7 +69,7 @@ Public Class FrmH2507MTB_Next
                         btn(i).Text = "F" & Format(i + 4, "0") & "    " & gModeData(i).strName
                     Case 8 To 13
                         btn(i).Text = "F " & Format(i - 4, "0") & "    " & gModeData(i).strName
-                    Case 14
+                    Case 14 To 16
                         btn(i).Text = "F" & Format(i - 4, "0") & "    " & gModeData(i).strName
                 End Select
 
