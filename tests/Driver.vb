@@ -25,6 +25,9 @@ Friend Module Driver
                                                          blnPosted = False
                                                          Try
                                                              steps(intStep - 1)()
+                                                         Catch ex As NotYet
+                                                             intStep -= 1
+                                                             intIdle += 1
                                                          Catch ex As Exception
                                                              If errStep Is Nothing Then errStep = ex
                                                          End Try
@@ -51,6 +54,17 @@ Friend Module Driver
         If errStep IsNot Nothing Then Throw New Exception("step " & intStep & ": " & errStep.Message, errStep)
         Assert.That(intStep, [Is].EqualTo(steps.Length), "steps run")
     End Sub
+
+    Private Class NotYet
+        Inherits Exception
+    End Class
+
+    ''' <summary>A step that waits, a tick at a time, until cond holds.</summary>
+    Friend Function Until(ByVal cond As Func(Of Boolean)) As Action
+        Return Sub()
+                   If Not cond() Then Throw New NotYet
+               End Sub
+    End Function
 
     ''' <summary>The window opened last, the one in front.</summary>
     Friend Function Top() As Form
