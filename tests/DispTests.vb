@@ -64,13 +64,15 @@ Public Class DispTests
         Dim fsOpen As FileStream = File.Create(strFile)
         Dim strLines() As String
 
-        gstrIniCSV_WRITE_PATH = Path.GetTempPath()
+        gintIniCSV_WRITE_Last = 0
+        gstrIniCSV_WRITE_PATHLast = ""
         ShowDisp(Data(1, 2),
                  Sub() Key(Disp(), Keys.F8),
                  Sub() Top().AcceptButton.PerformClick(),
                  Sub()
                      Assert.That(Disp().CntFP.mcntFPstrMsg, [Is].EqualTo("書き込みで使用するファイルはすでにオープンされています"))
                      Assert.That(fsOpen.Length, [Is].EqualTo(0))
+                     Assert.That(gstrIniCSV_WRITE_PATHLast, [Is].Empty, "a folder is remembered only after the whole file")
                      fsOpen.Dispose()
                      Key(Disp(), Keys.F8)
                  End Sub,
