@@ -4,7 +4,7 @@ Option Explicit On
 Imports GrapeCity.ActiveReports.SectionReportModel
 
 ''' <summary>
-''' 売上詳細分析表: A4 landscape. The page header holds the title, the conditions BUNSEKI(1 to 5),
+''' 売上詳細分析表: A3 landscape, for its 29 columns. The page header holds the title, the conditions BUNSEKI(1 to 5),
 ''' the dates and the column headers as the CSV takes them; the detail, one row of gdtbDisp with
 ''' the fields and formats of Template1.
 ''' </summary>
@@ -18,12 +18,12 @@ Public Class RptH2507MTB
         Dim sngX As Single = Margin
         Dim i As Integer
 
-        Document.PageWidth = 1169
-        Document.PageHeight = 827
+        Document.PageWidth = 1654
+        Document.PageHeight = 1169
         PageHeader.Height = 110
         Detail.Height = 14
 
-        subLabel(PageHeader.Controls, New Label, gstrModeName(gintINMode) & "売上詳細分析表", Margin, 0, 1129, 30, 16.0!)
+        subLabel(PageHeader.Controls, New Label, gstrModeName(gintINMode) & "売上詳細分析表", Margin, 0, 1000, 30, 16.0!)
         For i = 1 To 5
             subLabel(PageHeader.Controls, New Label, BUNSEKI(i).strTitle & " " & BUNSEKI(i).strText & " " & BUNSEKI(i).strName, Margin + (i - 1) * 220, 36, 216, 16, 8.0!)
         Next

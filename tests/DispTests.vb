@@ -99,7 +99,7 @@ Public Class DispTests
         Dim strFile As String = Path.Combine(Init(), "店舗売上詳細分析表_H2507MTB.PDF")
         Dim fsOpen As FileStream = File.Create(strFile)
 
-        ShowDisp(Data(Enumerable.Range(1, 100).ToArray()),
+        ShowDisp(Data(Enumerable.Range(1, 150).ToArray()),
                  Sub() Key(Disp(), Keys.F7),
                  Sub() Top().AcceptButton.PerformClick(),
                  Sub()
@@ -112,7 +112,7 @@ Public Class DispTests
                  Until(Function() TypeOf Top() Is FrmH2507MTB_Disp),
                  Sub() Key(Disp(), Keys.F1))
 
-        ' 101 rows, 48 a page.
+        ' 151 rows, 72 a page.
         Assert.That(Text.RegularExpressions.Regex.Matches(File.ReadAllText(strFile), "/Type\s*/Page\b").Count, [Is].EqualTo(3))
     End Sub
 
@@ -141,7 +141,7 @@ Public Class DispTests
     <Test>
     Public Sub F5_ShowsReportInViewer()
         Init()
-        ShowDisp(Data(Enumerable.Range(1, 50).ToArray()),
+        ShowDisp(Data(Enumerable.Range(1, 100).ToArray()),
                  Sub() Key(Disp(), Keys.F5),
                  Sub()
                      Assert.That(CType(Top(), mFrmRptPrint).Viewer1.Controls.Count, [Is].EqualTo(2), "pages")
