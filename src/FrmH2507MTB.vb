@@ -68,6 +68,7 @@ Public Class FrmH2507MTB
         Dim i As Integer
         Dim intOutMode As Integer
 
+        ' The analysis starts at level 1 in the first visible mode.
         gintBunseki_Line = 1
         For i = 16 To 1 Step -1
             If gModeData(i).blnVisible Then gintINMode = gModeData(i).intMode
