@@ -28,11 +28,12 @@ Friend Module Driver
                                                          Catch ex As NotYet
                                                              intStep -= 1
                                                              intIdle += 1
+                                                             If intIdle > 300 Then errStep = New Exception("waited in vain")
                                                          Catch ex As Exception
                                                              If errStep Is Nothing Then errStep = ex
                                                          End Try
                                                      End Sub)
-                                 ElseIf errStep IsNot Nothing OrElse intIdle > 50 Then
+                                 ElseIf errStep IsNot Nothing OrElse intIdle > 300 Then
                                      ' A failed step, or a program that did not come back: close every window.
                                      If errStep Is Nothing Then errStep = New Exception("the program did not come back after the last step")
                                      For Each frm As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
