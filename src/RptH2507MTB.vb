@@ -44,12 +44,13 @@ Public Class RptH2507MTB
         sngScale = (Document.PageWidth - Margin * 2) / tpl.ColumnHeaders.Sum(Function(c) c.Width)
         For i = 0 To tpl.Cells.Count - 1
             Dim txt As New TextBox
+            Dim sngWidth As Single = tpl.ColumnHeaders(i).Width * sngScale
             txt.DataField = tpl.Cells(i).DataField
             txt.OutputFormat = tpl.Cells(i).Style.Format
-            subLabel(Detail.Controls, txt, "", sngX, 0, tpl.ColumnHeaders(i).Width * sngScale - 2, Detail.Height, 6.0!)
-            subLabel(PageHeader.Controls, New Label, strHead(i), sngX, 80, tpl.ColumnHeaders(i).Width * sngScale - 2, 28, 6.0!)
+            subLabel(Detail.Controls, txt, "", sngX, 0, sngWidth - 2, Detail.Height, 6.0!)
+            subLabel(PageHeader.Controls, New Label, strHead(i), sngX, 80, sngWidth - 2, 28, 6.0!)
             If txt.OutputFormat <> "" Then txt.Alignment = StringAlignment.Far
-            sngX += tpl.ColumnHeaders(i).Width * sngScale
+            sngX += sngWidth
         Next
 
     End Sub
