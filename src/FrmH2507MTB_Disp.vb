@@ -195,9 +195,9 @@ Public Class FrmH2507MTB_Disp
             Case 12
                 With gfrmNext
                     .ShowDialog()
-                    If (.gintOutSyori < 99) Then
-                        ' This runs before Close because it reads MrsDisp.CurrentRow, and it needs
-                        ' a current row to exist.
+                    If (.gintOutSyori < 99) AndAlso MrsDisp.CurrentRow IsNot Nothing Then
+                        ' This runs before Close because it reads MrsDisp.CurrentRow. An empty
+                        ' result has no current row, so nothing is picked and the form stays.
                         SubNext_Bunseki()
                         ' The dialog's choice is passed on as the out mode, after BUNSEKI has been
                         ' filled.

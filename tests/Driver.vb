@@ -34,12 +34,13 @@ Friend Module Driver
                                                          End Try
                                                      End Sub)
                                  ElseIf errStep IsNot Nothing OrElse intIdle > 300 Then
-                                     ' A failed step, or a program that did not come back: close every window.
+                                     ' A failed step, or a program that did not come back: close the window in front, a tick
+                                     ' each, as a window closed under a dialog leaves its message loop running.
                                      If errStep Is Nothing Then errStep = New Exception("the program did not come back after the last step")
-                                     For Each frm As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
-                                         If TypeOf frm Is FrmH2507MTB_Disp Then CType(frm, FrmH2507MTB_Disp).mintOutMode = 99
-                                         frm.Close()
-                                     Next
+                                     If Application.OpenForms.Count > 0 Then
+                                         If TypeOf Top() Is FrmH2507MTB_Disp Then CType(Top(), FrmH2507MTB_Disp).mintOutMode = 99
+                                         Top().Close()
+                                     End If
                                  Else
                                      intIdle += 1
                                  End If

@@ -48,7 +48,7 @@ Public Class LoopTests
     End Sub
 
     <Test>
-    Public Sub NextAnalysis_F12PicksNextLevel_F3GoesBack()
+    Public Sub NextAnalysis_F12PicksNextLevel_F3GoesBack_EmptyResultPicksNothing()
         Run(AddressOf Main,
             Sub() Key(Top(), Keys.F5),
             Sub() Key(Top(), Keys.F12),
@@ -76,7 +76,20 @@ Public Class LoopTests
                 Assert.That(gintBunseki_Line, [Is].EqualTo(1))
                 Assert.That(frm.CntHP.mcntHP_NAME(0), [Is].EqualTo("店舗売上在庫詳細分析"))
                 Assert.That(gdtbDisp.Rows(0)("KEY"), [Is].EqualTo("0001"))
-                Key(frm, Keys.F1)
+                Grid(frm).CurrentCell = Grid(frm).Rows(1).Cells(0)
+                Key(frm, Keys.F12)
+            End Sub,
+            Sub() Key(Top(), Keys.F6),
+            Sub()
+                ' 部門 under store 0002 is empty: a pick from F12 there leaves the form as it is.
+                Assert.That(gdtbDisp.Rows.Count, [Is].EqualTo(0))
+                Key(Top(), Keys.F12)
+            End Sub,
+            Sub() Key(Top(), Keys.F7),
+            Sub()
+                Assert.That(Top(), [Is].InstanceOf(GetType(FrmH2507MTB_Disp)))
+                Assert.That(gintBunseki_Line, [Is].EqualTo(2))
+                Key(Top(), Keys.F1)
             End Sub,
             Sub() Key(Top(), Keys.F1))
     End Sub
