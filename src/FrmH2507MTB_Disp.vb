@@ -1034,42 +1034,40 @@ Public Class FrmH2507MTB_Disp
 
                 With gobjCommDB
                     If (.FncGET_MSG(29, 29) = True) Then                         'ＰＤＦ書出し中
-                        ' PDF messages go to the function panel of gFrmプリント範囲, not to this form's
-                        ' CntFP.
-                        gFrmプリント範囲.CntFP.mcntFPstrMsg = .mstrMsg_1
+                        CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                 End With
 
-                gFrmプリント範囲.CntFP.cntsubFP_Disp(C_F表示)
+                CntFP.cntsubFP_Disp(C_F表示)
             Case 1
 
                 With gobjCommDB
                     If (.FncGET_MSG(21, 21) = True) Then                         '書き込みで使用するファイルはすでにオープンされています
-                        gFrmプリント範囲.CntFP.mcntFPstrMsg = .mstrMsg_1
+                        CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
 
                 End With
-                gFrmプリント範囲.CntFP.cntsubFP_Disp(C_F表示)
+                CntFP.cntsubFP_Disp(C_F表示)
             Case 2
 
                 With gobjCommDB
                     If (.FncGET_MSG(22, 22) = True) Then                         '指定されたファイルが見つかりません。
-                        gFrmプリント範囲.CntFP.mcntFPstrMsg = .mstrMsg_1
+                        CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
 
                 End With
-                gFrmプリント範囲.CntFP.cntsubFP_Disp(C_F表示)
+                CntFP.cntsubFP_Disp(C_F表示)
             Case Else
 
                 'CSV書き込み処理で異常が発生しました。
                 With gobjCommDB
                     If (.FncGET_MSG(20, 20) = True) Then                         'CSV書き込み処理で異常が発生しました。
-                        gFrmプリント範囲.CntFP.mcntFPstrMsg = .mstrMsg_1
+                        CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
 
                 End With
 
-                gFrmプリント範囲.CntFP.cntsubFP_Disp(C_F表示)
+                CntFP.cntsubFP_Disp(C_F表示)
 
         End Select
 

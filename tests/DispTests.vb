@@ -103,7 +103,7 @@ Public Class DispTests
                  Sub() Key(Disp(), Keys.F7),
                  Sub() Top().AcceptButton.PerformClick(),
                  Sub()
-                     Assert.That(gFrmプリント範囲.CntFP.mcntFPstrMsg, [Is].EqualTo("書き込みで使用するファイルはすでにオープンされています"))
+                     Assert.That(Disp().CntFP.mcntFPstrMsg, [Is].EqualTo("書き込みで使用するファイルはすでにオープンされています"))
                      Assert.That(fsOpen.Length, [Is].EqualTo(0))
                      fsOpen.Dispose()
                      Key(Disp(), Keys.F7)
