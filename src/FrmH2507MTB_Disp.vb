@@ -950,8 +950,10 @@ Public Class FrmH2507MTB_Disp
 
             ' Only detail rows (TOTAL = 0) are written, so total rows never appear in the CSV.
             If (CInt(dtbRow.Item("TOTAL")) = 0) Then
-                strName = strName & CStr(dtbRow.Item("KEY")) & ","
-                strName = strName & CStr(dtbRow.Item("NAME")) & ","
+                ' A key or name that holds a comma is quoted, its quotes doubled, so the columns
+                ' after it keep their place.
+                strName = strName & If(InStr(CStr(dtbRow.Item("KEY")), ",") > 0, """" & Replace(CStr(dtbRow.Item("KEY")), """", """""") & """", CStr(dtbRow.Item("KEY"))) & ","
+                strName = strName & If(InStr(CStr(dtbRow.Item("NAME")), ",") > 0, """" & Replace(CStr(dtbRow.Item("NAME")), """", """""") & """", CStr(dtbRow.Item("NAME"))) & ","
                 strName = strName & Format(dtbRow.Item("KOSU"), "0") & ","
                 strName = strName & Format(dtbRow.Item("KOSU_KYA"), "0.0") & ","
                 strName = strName & Format(dtbRow.Item("KOSU_HI"), "0.00") & ","
