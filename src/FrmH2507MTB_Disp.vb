@@ -21,13 +21,13 @@ Public Class FrmH2507MTB_Disp
     Public Const C_FＰＤＦ = 7
     Public Const C_FＣＳＶ = 8
 
-    Private Sub FrmMT2292MT_Disp_FormClosed1(sender As Object,
+    Private Sub FrmH2507MTB_Disp_FormClosed(sender As Object,
                                                 e As System.Windows.Forms.FormClosedEventArgs) _
                                                 Handles MyBase.FormClosed
 
     End Sub
 
-    Private Sub FrmMT2292MT_Disp_Shown1(sender As Object, e As System.EventArgs) _
+    Private Sub FrmH2507MTB_Disp_Shown(sender As Object, e As System.EventArgs) _
                                                      Handles MyBase.Shown
 
         CntHP.mcntHP_Init()
@@ -163,7 +163,7 @@ Public Class FrmH2507MTB_Disp
     '-------------------------------------------------------------------------------
     '   ファンクション設定処理 
     '------------------------------------------------------------------------------- 
-    Private Sub FrmMT2292MT_Disp_KeyDown(sender As Object,
+    Private Sub FrmH2507MTB_Disp_KeyDown(sender As Object,
                                             e As System.Windows.Forms.KeyEventArgs) _
                                             Handles MyBase.KeyDown
 
