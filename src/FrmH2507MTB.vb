@@ -44,8 +44,8 @@ Public Class FrmH2507MTB
     '-------------------------------------------------------------------------------
     Private Sub FrmH2507MTB_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
 
-        If (CInt(e.KeyCode) >= 112 And CInt(e.KeyCode) <= 123) Then
-            CntFP.cntFkey_Down_Chk(CInt(e.KeyCode) - 111)
+        If (e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F12) Then
+            CntFP.cntFkey_Down_Chk(e.KeyCode - Keys.F1 + 1)
         End If
 
     End Sub

@@ -167,10 +167,10 @@ Public Class FrmH2507MTB_Disp
                                             e As System.Windows.Forms.KeyEventArgs) _
                                             Handles MyBase.KeyDown
 
-        ' KeyCode 112 to 123 is F1 to F12, and subtracting 111 gives the key number 1 to 12.
+        ' F1 to F12 give the key number 1 to 12.
         ' KeyPreview on the form lets these keys arrive here even while the grid has focus.
-        If (CInt(e.KeyCode) >= 112 And CInt(e.KeyCode) <= 123) Then
-            CntFP.cntFkey_Down_Chk(CInt(e.KeyCode) - 111)
+        If (e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F12) Then
+            CntFP.cntFkey_Down_Chk(e.KeyCode - Keys.F1 + 1)
         End If
 
     End Sub
