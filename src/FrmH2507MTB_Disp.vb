@@ -10,8 +10,6 @@ Public Class FrmH2507MTB_Disp
 
     Public mintOutMode As Integer
 
-    Private Fkey(24) As Boolean
-
     ''' <summary>
     ''' These values equal the F-key numbers so they match e in CntFP_cntFkey_Down. They are also
     ''' passed to cntsubFP_Disp.
@@ -738,7 +736,6 @@ Public Class FrmH2507MTB_Disp
         Dim strCSV_Title As String
 
         '書出し中：
-        strCSV_Title = ""
         strCSV_Title = gstrModeName(gintINMode) & "売上詳細分析表"
 
         With gobjCommDB
@@ -749,7 +746,7 @@ Public Class FrmH2507MTB_Disp
 
         End With
 
-        CntFP.cntsubFP_Disp(Me.C_F表示)
+        CntFP.cntsubFP_Disp(C_F表示)
 
         ' Full-width and half-width spaces are removed so the title can be used in the dialog
         ' title and the file name.
@@ -768,12 +765,9 @@ Public Class FrmH2507MTB_Disp
         gobjCommDB.pfcCSV_Write_Main()
 
 
-        Dim tmp_strName As String = gobjCommDB.mstrCSV_Write_File_Name
-        Dim tmp_intFlg As Integer = gobjCommDB.mintCSV_Write_Status
-
         ' Status 0 means a file was chosen, 1 means it is already open, 2 means not found, and
         ' anything else is a write error.
-        Select Case tmp_intFlg
+        Select Case gobjCommDB.mintCSV_Write_Status
             Case 0
 
                 If fncCSV_Write_Head(strCSV_Title) = True Then
@@ -785,7 +779,7 @@ Public Class FrmH2507MTB_Disp
                             End If
 
                         End With
-                        CntFP.cntsubFP_Disp(Me.C_F表示)
+                        CntFP.cntsubFP_Disp(C_F表示)
                         ' The remembered folder is updated only after the header, title and every
                         ' line have been written.
                         gstrIniCSV_WRITE_PATHLast = gobjCommDB.mstrCSV_Write_Path
@@ -799,7 +793,7 @@ Public Class FrmH2507MTB_Disp
                     End If
 
                 End With
-                CntFP.cntsubFP_Disp(Me.C_F表示)
+                CntFP.cntsubFP_Disp(C_F表示)
             ' The CSV path shows message 23 for status 2, while subPDFFile_Out shows message 22.
             Case 2
 
@@ -809,7 +803,7 @@ Public Class FrmH2507MTB_Disp
                     End If
 
                 End With
-                CntFP.cntsubFP_Disp(Me.C_F表示)
+                CntFP.cntsubFP_Disp(C_F表示)
             Case Else
 
                 'CSV書き込み処理で異常が発生しました。
@@ -819,7 +813,7 @@ Public Class FrmH2507MTB_Disp
                     End If
 
                 End With
-                CntFP.cntsubFP_Disp(Me.C_F表示)
+                CntFP.cntsubFP_Disp(C_F表示)
 
         End Select
 
@@ -827,7 +821,6 @@ Public Class FrmH2507MTB_Disp
 
     Private Function fncCSV_Write_Head(ByVal strFileTitle As String) As Boolean
         Dim strDetineName As String
-        strDetineName = ""
 
         fncCSV_Write_Head = True
         '----------------------------------------------------------------
@@ -937,7 +930,6 @@ Public Class FrmH2507MTB_Disp
         ' The bar's maximum counts every row, including the total rows that are skipped.
         CntFP.mcntFPintPbar(0) = gdtbDisp.Rows.Count
         CntFP.mcntFPintPbar(1) = intLine
-        fncCSV_Write_Item = True
 
         For Each dtbRow As DataRow In gdtbDisp.Rows
             intLine = intLine + 1
@@ -970,7 +962,7 @@ Public Class FrmH2507MTB_Disp
                 strName = strName & Format(dtbRow.Item("SORI"), "0") & ","
                 ' SORI_RITU is held as a fraction and written as a percentage. For example, 0.2345
                 ' × 100 gives "23.45".
-                strName = strName & Format(CDec(dtbRow.Item("SORI_RITU")) * CDec(100), "0.00") & ","
+                strName = strName & Format(CDec(dtbRow.Item("SORI_RITU")) * 100, "0.00") & ","
                 strName = strName & Format(dtbRow.Item("SORI_HI"), "0.00") & ","
                 strName = strName & Format(dtbRow.Item("SORI_ZHI"), "0.00") & ","
                 strName = strName & Format(dtbRow.Item("YOS_UHI"), "0.00") & ","
@@ -1010,8 +1002,6 @@ Public Class FrmH2507MTB_Disp
 
         Dim strPDF_Title As String
 
-        strPDF_Title = ""
-
         strPDF_Title = gstrModeName(gintINMode) & "売上詳細分析表"
 
 
@@ -1028,10 +1018,7 @@ Public Class FrmH2507MTB_Disp
         gobjCommDB.pfcCSV_Write_Main()
 
 
-        Dim tmp_strName As String = gobjCommDB.mstrCSV_Write_File_Name
-        Dim tmp_intFlg As Integer = gobjCommDB.mintCSV_Write_Status
-
-        Select Case tmp_intFlg
+        Select Case gobjCommDB.mintCSV_Write_Status
             Case 0
 
                 With gobjCommDB
@@ -1074,7 +1061,7 @@ Public Class FrmH2507MTB_Disp
         End Select
 
         ' The raw status is returned, and the F7 handler prints only when it is 0.
-        Return tmp_intFlg
+        Return gobjCommDB.mintCSV_Write_Status
 
     End Function
 
