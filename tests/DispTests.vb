@@ -1,4 +1,4 @@
-''' <summary>Jobs 8 to 13 on FrmH2507MTB_Disp, opened on a gdtbDisp made here, as the analysis loop opens it.</summary>
+''' <summary>FrmH2507MTB_Disp on its own, opened on a gdtbDisp made here, as the analysis loop opens it: sort, row colours, the double-click bound and the four outputs.</summary>
 <TestFixture>
 Public Class DispTests
 

@@ -1,4 +1,4 @@
-''' <summary>Jobs 1 to 7 and 14: the program from Sub Main, through its main window and the analysis loop.</summary>
+''' <summary>The program from Sub Main, through its main window, the analysis loop and the Next dialog.</summary>
 <TestFixture>
 Public Class LoopTests
 
